@@ -28,7 +28,7 @@ Public Class Form1
         Lb_com3.Text = 0
 
         ' Image.FromFile throws if the gif is not in the images folder under the startup path.
-        Bt_COM.Image = Image.FromFile(Application.StartupPath + "\images\Pow_off.gif")
+        Bt_COM.Image = Image.FromFile(Application.StartupPath + "/images/Pow_off.gif")
 
         '１CH用
 
@@ -197,12 +197,12 @@ Public Class Form1
                 ' F_Tx1 = 1 lets Tx_T1_Tick start sending channel frames once the port is open.
                 F_Tx1.Text = 1
                 SerialPort1.Open()
-                Bt_COM.Image = Image.FromFile(Application.StartupPath + "\images\Pow_on.gif")
+                Bt_COM.Image = Image.FromFile(Application.StartupPath + "/images/Pow_on.gif")
                 Tx_Com1.Text = Lb_com3.Text + " で通信中"
 
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "エラー")
-                Bt_COM.Image = Image.FromFile(Application.StartupPath + "\images\Pow_off.gif")
+                Bt_COM.Image = Image.FromFile(Application.StartupPath + "/images/Pow_off.gif")
 
             End Try
         Else
@@ -304,7 +304,7 @@ Public Class Form1
         ' Tx_T1 ticks every 12 ms. While F_Tx1 is 0, the port is closed again on every tick. That
         ' is how a click on Bt_COM over an open port disconnects.
         If (F_Tx1.Text = 0) Then
-            Bt_COM.Image = Image.FromFile(Application.StartupPath + "\images\Pow_off.gif")
+            Bt_COM.Image = Image.FromFile(Application.StartupPath + "/images/Pow_off.gif")
             Try
                 SerialPort1.Close()
                 Tx_Com1.Text = ""
