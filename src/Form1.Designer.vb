@@ -654,6 +654,7 @@ Partial Class Form1
         '
         Me.Program_List.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Program_List.FormattingEnabled = True
+        Me.Program_List.DisplayMember = "Name"
         Me.Program_List.ItemHeight = 12
         Me.Program_List.Location = New System.Drawing.Point(5, 295)
         Me.Program_List.Name = "Program_List"
