@@ -36,6 +36,11 @@ Namespace Global.System.IO.Ports
             _IsOpen = False
         End Sub
 
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            Close()
+            MyBase.Dispose(disposing)
+        End Sub
+
         Public ReadOnly Property BytesToRead As Integer
             Get
                 SyncLock Answers
@@ -89,7 +94,9 @@ Namespace Global.System.IO.Ports
                 SyncLock Answers
                     Answers.Enqueue(Address)
                 End SyncLock
-                Threading.ThreadPool.QueueUserWorkItem(Sub(state) RaiseEvent DataReceived(Me, Nothing))
+                Threading.ThreadPool.QueueUserWorkItem(Sub(state)
+                                                           If IsOpen Then RaiseEvent DataReceived(Me, Nothing)
+                                                       End Sub)
             End If
         End Sub
 

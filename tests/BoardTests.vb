@@ -29,6 +29,10 @@ Public Class BoardTests
             form.Bt_COM.PerformClick()
             Assert.True(WaitFor(Function() Not form.SerialPort1.IsOpen))
             Assert.Equal("", form.Tx_Com1.Text)
+            form.ListBox1.SelectedIndex = form.ListBox1.Items.Add("/dev/gone")
+            Mouse(form.ListBox1, "OnMouseClick")
+            Assert.Equal("エラー", Answer(AddressOf form.Bt_COM.PerformClick))
+            Assert.False(form.SerialPort1.IsOpen)
         End Using
     End Sub
 
