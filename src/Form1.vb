@@ -304,7 +304,7 @@ Public Class Form1
         ' Tx_T1 ticks every 12 ms. While F_Tx1 is 0, the port is closed again on every tick. That
         ' is how a click on Bt_COM over an open port disconnects.
         If (F_Tx1.Text = 0) Then
-            Bt_COM.Image = Image.FromFile(Application.StartupPath + "/images/Pow_off.gif")
+            If SerialPort1.IsOpen Then Bt_COM.Image = Image.FromFile(Application.StartupPath + "/images/Pow_off.gif")
             Try
                 SerialPort1.Close()
                 Tx_Com1.Text = ""

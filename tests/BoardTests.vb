@@ -29,6 +29,9 @@ Public Class BoardTests
             form.Bt_COM.PerformClick()
             Assert.True(WaitFor(Function() Not form.SerialPort1.IsOpen))
             Assert.Equal("", form.Tx_Com1.Text)
+            Dim off = form.Bt_COM.Image
+            Assert.NotEqual(Color.FromArgb(0, &HC0, 0), CType(off, Bitmap).GetPixel(0, 0))
+            Assert.False(WaitFor(Function() form.Bt_COM.Image IsNot off, 100))
             form.ListBox1.SelectedIndex = form.ListBox1.Items.Add("/dev/gone")
             Mouse(form.ListBox1, "OnMouseClick")
             Assert.Equal("エラー", Answer(AddressOf form.Bt_COM.PerformClick))
