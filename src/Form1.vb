@@ -785,6 +785,7 @@ Public Class Form1
                     SerialPort1.Write(data1, 0, data1.Length)
 
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message, "エラー")
                 End Try
             End If
         End If
@@ -1136,19 +1137,19 @@ Public Class Form1
             'ファイル内データの読み込み
             x2 = 0
             ' TextFieldParser cannot rewind, so a second parser is opened for the filling pass.
-            Dim MyParser2 As New Microsoft.VisualBasic.FileIO.TextFieldParser(lline, System.Text.Encoding.GetEncoding("Shift_JIS"))
-            MyParser2.SetDelimiters(",")
+            Using MyParser2 As New Microsoft.VisualBasic.FileIO.TextFieldParser(lline, System.Text.Encoding.GetEncoding("Shift_JIS"))
+                MyParser2.SetDelimiters(",")
 
-            Do Until MyParser2.EndOfData
-                Dim currentRow() As String = MyParser2.ReadFields()
+                Do Until MyParser2.EndOfData
+                    Dim currentRow() As String = MyParser2.ReadFields()
 
-                For ANygo As Integer = 0 To PrNo
-                    DSP1(x2, ANygo) = currentRow(ANygo)
-                Next
+                    For ANygo As Integer = 0 To PrNo
+                        DSP1(x2, ANygo) = currentRow(ANygo)
+                    Next
 
-                x2 = x2 + 1
-            Loop
-            MyParser2.Close()
+                    x2 = x2 + 1
+                Loop
+            End Using
 
             'プログラムデータ表示欄クリア
             Tx_Program.Text = ""
@@ -1380,6 +1381,7 @@ Public Class Form1
             ' Reached when the file cannot be opened or read, or when a row has fewer fields than
             ' the last row.
             MsgBox("記述エラーにより読込不可(分割(ｶﾝﾏ)不良)", , "エラー")
+            Au_ok.Text = 1
 
         End Try
 
