@@ -189,7 +189,7 @@ Public Class Form1
             'Port番号の設定
             SerialPort1.PortName = Lb_com3.Text
             'ボーレートの設定
-            SerialPort1.BaudRate = Int32.Parse("9600")
+            SerialPort1.BaudRate = 9600
             'パリティビットの設定
             SerialPort1.Parity = Ports.Parity.None
 
@@ -336,7 +336,6 @@ Public Class Form1
     ''' </summary>
     Private Sub TxData()
         Dim a1 As Byte
-        Dim bb1 As Byte
         a1 = Lb_ADD_No.Text
 
         If (a1 = 0) Then
@@ -374,11 +373,9 @@ Public Class Form1
         Dim H_data1 As Byte
         Dim L_data1 As Byte
         Dim DN1 As Byte
-        Dim aa1, ab1, ac1, ad1, ae1, af1, ag1, ah1, ai1 As Byte
+        Dim aa1, ab1, ac1, ad1, ae1, af1, ag1, ah1 As Byte
         '
-        lb1 = "FF"
-
-        H_data1 = Convert.ToUInt32(lb1, 16)
+        H_data1 = &HFF
 
         DN1 = CBox_S1.Text
 
@@ -728,7 +725,6 @@ Public Class Form1
     ''' </summary>
     Private Sub Bt_M2R_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Bt_M2R.MouseDown
         Dim H_data, DN1 As Byte
-        Dim lb1 As String
 
         ' Outside address-setting mode the button does nothing, not even change colour.
         If (Lb_Mood.Text = 1) Then
@@ -736,9 +732,7 @@ Public Class Form1
 
             DN1 = 0
 
-            lb1 = "EF"
-
-            H_data = Convert.ToUInt32(lb1, 16)
+            H_data = &HEF
 
             If (SerialPort1.IsOpen = True) Then
                 Try
@@ -764,8 +758,7 @@ Public Class Form1
     ''' Sends 0xEE followed by the new address chosen in CBox_M2 (1 to 10).
     ''' </summary>
     Private Sub Bt_M2W_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Bt_M2W.MouseDown
-        Dim H_lightd1, DN1 As Byte
-        Dim lb1 As String
+        Dim H_data1, DN1 As Byte
 
         If (Lb_Mood.Text = 1) Then
             Bt_M2W.BackColor = Color.Lime
@@ -773,15 +766,13 @@ Public Class Form1
             DN1 = CBox_M2.Text
 
 
-            lb1 = "EE"
-
-            H_lightd1 = Convert.ToUInt32(lb1, 16)
+            H_data1 = &HEE
 
             If (SerialPort1.IsOpen = True) Then
                 Try
                     SerialPort1.Parity = Ports.Parity.None
                     ' データの送信(byte[])
-                    Dim data1 As Byte() = New Byte(1) {H_lightd1, DN1}
+                    Dim data1 As Byte() = New Byte(1) {H_data1, DN1}
                     SerialPort1.Write(data1, 0, data1.Length)
 
                 Catch ex As Exception
@@ -986,11 +977,9 @@ Public Class Form1
         If sw1.Text = 1 Then
 
             Dim a As Integer = CInt(Pro_a.Text)
-            Dim b As Integer = CInt(Pro_b.Text)
 
             ' a becomes the index of the last row in DSP1.
             a = a - 1
-            b = b - 1
 
             Dim Ex1 As Integer
 
