@@ -124,7 +124,7 @@ Public Class Form1
     ''' </summary>
     Private Sub Com_T1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Com_T1.Tick
         ' There is room for 31 port names, indexes 0 to 30.
-        Dim XXX1(30) As String
+        Dim Com_names(30) As String
         Dim Cx1, Cx2, Cx3 As Integer
 
         Cx2 = 0
@@ -133,7 +133,7 @@ Public Class Form1
 
         For Each p_name As String In My.Computer.Ports.SerialPortNames
             Lb_com2.Text = p_name
-            XXX1(Cx2) = Lb_com2.Text
+            Com_names(Cx2) = Lb_com2.Text
             Cx2 = Cx2 + 1
 
         Next
@@ -158,7 +158,7 @@ Public Class Form1
         ListBox1.Items.Clear()
 
         For Cx1 = 0 To Cx2 - 1
-            ListBox1.Items.Add(XXX1(Cx1))
+            ListBox1.Items.Add(Com_names(Cx1))
         Next
 
 
@@ -1132,8 +1132,8 @@ Public Class Form1
                 Do Until MyParser2.EndOfData
                     Dim currentRow() As String = MyParser2.ReadFields()
 
-                    For ANygo As Integer = 0 To PrNo
-                        DSP1(x2, ANygo) = currentRow(ANygo)
+                    For ColNo As Integer = 0 To PrNo
+                        DSP1(x2, ColNo) = currentRow(ColNo)
                     Next
 
                     x2 = x2 + 1
@@ -1148,7 +1148,7 @@ Public Class Form1
 
             '↓プログラムデータの表示チェックと表示
 
-            Dim X2g, Xanyo As Integer
+            Dim X2g, RowNo As Integer
             Dim BT1, BT2, BT3, BT4 As String
 
             Tx_Program.AppendText(System.Environment.NewLine)
@@ -1162,7 +1162,7 @@ Public Class Form1
             X2g = 1
 
 
-            For Xanyo = 0 To ANX
+            For RowNo = 0 To ANX
 
                 BT2 = X2g
                 ' Pads the row number to four digits, so row 12 prints as "0012".
@@ -1174,11 +1174,11 @@ Public Class Form1
 
                     BT3 = ""
                     BT4 = ""
-                    If DSP1(Xanyo, 0) = "ch1_on" Then
+                    If DSP1(RowNo, 0) = "ch1_on" Then
 
                         ' Only the length of the time is checked. Any 8-character text passes, and
                         ' it is later compared as text with Now formatted as HH:mm:ss.
-                        PrNo = DSP1(Xanyo, 1).Length
+                        PrNo = DSP1(RowNo, 1).Length
 
                         If PrNo = 8 Then
                             BT3 = ""
@@ -1188,8 +1188,8 @@ Public Class Form1
                         End If
 
 
-                    ElseIf DSP1(Xanyo, 0) = "ch1_ff" Then
-                        PrNo = DSP1(Xanyo, 1).Length
+                    ElseIf DSP1(RowNo, 0) = "ch1_ff" Then
+                        PrNo = DSP1(RowNo, 1).Length
 
                         If PrNo = 8 Then
                             BT3 = ""
@@ -1197,8 +1197,8 @@ Public Class Form1
                             BT1 = "※記述エラー"
                             Au_ok.Text = 1
                         End If
-                    ElseIf DSP1(Xanyo, 0) = "ch2_on" Then
-                        PrNo = DSP1(Xanyo, 1).Length
+                    ElseIf DSP1(RowNo, 0) = "ch2_on" Then
+                        PrNo = DSP1(RowNo, 1).Length
 
                         If PrNo = 8 Then
                             BT3 = ""
@@ -1206,8 +1206,8 @@ Public Class Form1
                             BT1 = "※記述エラー"
                             Au_ok.Text = 1
                         End If
-                    ElseIf DSP1(Xanyo, 0) = "ch2_ff" Then
-                        PrNo = DSP1(Xanyo, 1).Length
+                    ElseIf DSP1(RowNo, 0) = "ch2_ff" Then
+                        PrNo = DSP1(RowNo, 1).Length
 
                         If PrNo = 8 Then
                             BT3 = ""
@@ -1216,8 +1216,8 @@ Public Class Form1
                             Au_ok.Text = 1
                         End If
 
-                    ElseIf DSP1(Xanyo, 0) = "ch3_on" Then
-                        PrNo = DSP1(Xanyo, 1).Length
+                    ElseIf DSP1(RowNo, 0) = "ch3_on" Then
+                        PrNo = DSP1(RowNo, 1).Length
 
                         If PrNo = 8 Then
                             BT3 = ""
@@ -1225,8 +1225,8 @@ Public Class Form1
                             BT1 = "※記述エラー"
                             Au_ok.Text = 1
                         End If
-                    ElseIf DSP1(Xanyo, 0) = "ch3_ff" Then
-                        PrNo = DSP1(Xanyo, 1).Length
+                    ElseIf DSP1(RowNo, 0) = "ch3_ff" Then
+                        PrNo = DSP1(RowNo, 1).Length
 
                         If PrNo = 8 Then
                             BT3 = ""
@@ -1234,8 +1234,8 @@ Public Class Form1
                             BT1 = "※記述エラー"
                             Au_ok.Text = 1
                         End If
-                    ElseIf DSP1(Xanyo, 0) = "ch4_on" Then
-                        PrNo = DSP1(Xanyo, 1).Length
+                    ElseIf DSP1(RowNo, 0) = "ch4_on" Then
+                        PrNo = DSP1(RowNo, 1).Length
 
                         If PrNo = 8 Then
                             BT3 = ""
@@ -1243,8 +1243,8 @@ Public Class Form1
                             BT1 = "※記述エラー"
                             Au_ok.Text = 1
                         End If
-                    ElseIf DSP1(Xanyo, 0) = "ch4_ff" Then
-                        PrNo = DSP1(Xanyo, 1).Length
+                    ElseIf DSP1(RowNo, 0) = "ch4_ff" Then
+                        PrNo = DSP1(RowNo, 1).Length
 
                         If PrNo = 8 Then
                             BT3 = ""
@@ -1252,8 +1252,8 @@ Public Class Form1
                             BT1 = "※記述エラー"
                             Au_ok.Text = 1
                         End If
-                    ElseIf DSP1(Xanyo, 0) = "ch5_on" Then
-                        PrNo = DSP1(Xanyo, 1).Length
+                    ElseIf DSP1(RowNo, 0) = "ch5_on" Then
+                        PrNo = DSP1(RowNo, 1).Length
 
                         If PrNo = 8 Then
                             BT3 = ""
@@ -1261,8 +1261,8 @@ Public Class Form1
                             BT1 = "※記述エラー"
                             Au_ok.Text = 1
                         End If
-                    ElseIf DSP1(Xanyo, 0) = "ch5_ff" Then
-                        PrNo = DSP1(Xanyo, 1).Length
+                    ElseIf DSP1(RowNo, 0) = "ch5_ff" Then
+                        PrNo = DSP1(RowNo, 1).Length
 
                         If PrNo = 8 Then
                             BT3 = ""
@@ -1270,8 +1270,8 @@ Public Class Form1
                             BT1 = "※記述エラー"
                             Au_ok.Text = 1
                         End If
-                    ElseIf DSP1(Xanyo, 0) = "ch6_on" Then
-                        PrNo = DSP1(Xanyo, 1).Length
+                    ElseIf DSP1(RowNo, 0) = "ch6_on" Then
+                        PrNo = DSP1(RowNo, 1).Length
 
                         If PrNo = 8 Then
                             BT3 = ""
@@ -1279,8 +1279,8 @@ Public Class Form1
                             BT1 = "※記述エラー"
                             Au_ok.Text = 1
                         End If
-                    ElseIf DSP1(Xanyo, 0) = "ch6_ff" Then
-                        PrNo = DSP1(Xanyo, 1).Length
+                    ElseIf DSP1(RowNo, 0) = "ch6_ff" Then
+                        PrNo = DSP1(RowNo, 1).Length
 
                         If PrNo = 8 Then
                             BT3 = ""
@@ -1288,8 +1288,8 @@ Public Class Form1
                             BT1 = "※記述エラー"
                             Au_ok.Text = 1
                         End If
-                    ElseIf DSP1(Xanyo, 0) = "ch7_on" Then
-                        PrNo = DSP1(Xanyo, 1).Length
+                    ElseIf DSP1(RowNo, 0) = "ch7_on" Then
+                        PrNo = DSP1(RowNo, 1).Length
 
                         If PrNo = 8 Then
                             BT3 = ""
@@ -1297,8 +1297,8 @@ Public Class Form1
                             BT1 = "※記述エラー"
                             Au_ok.Text = 1
                         End If
-                    ElseIf DSP1(Xanyo, 0) = "ch7_ff" Then
-                        PrNo = DSP1(Xanyo, 1).Length
+                    ElseIf DSP1(RowNo, 0) = "ch7_ff" Then
+                        PrNo = DSP1(RowNo, 1).Length
 
                         If PrNo = 8 Then
                             BT3 = ""
@@ -1306,8 +1306,8 @@ Public Class Form1
                             BT1 = "※記述エラー"
                             Au_ok.Text = 1
                         End If
-                    ElseIf DSP1(Xanyo, 0) = "ch8_on" Then
-                        PrNo = DSP1(Xanyo, 1).Length
+                    ElseIf DSP1(RowNo, 0) = "ch8_on" Then
+                        PrNo = DSP1(RowNo, 1).Length
 
                         If PrNo = 8 Then
                             BT3 = ""
@@ -1315,8 +1315,8 @@ Public Class Form1
                             BT1 = "※記述エラー"
                             Au_ok.Text = 1
                         End If
-                    ElseIf DSP1(Xanyo, 0) = "ch8_ff" Then
-                        PrNo = DSP1(Xanyo, 1).Length
+                    ElseIf DSP1(RowNo, 0) = "ch8_ff" Then
+                        PrNo = DSP1(RowNo, 1).Length
 
                         If PrNo = 8 Then
                             BT3 = ""
@@ -1324,9 +1324,9 @@ Public Class Form1
                             BT1 = "※記述エラー"
                             Au_ok.Text = 1
                         End If
-                    ElseIf DSP1(Xanyo, 0) = ";" Then
+                    ElseIf DSP1(RowNo, 0) = ";" Then
                         BT3 = "コメント"
-                        DSP1(Xanyo, 1) = ""
+                        DSP1(RowNo, 1) = ""
                     Else
                         ' Anything else, including a blank command, marks the program as faulty.
                         BT1 = "※記述エラー"
@@ -1334,12 +1334,12 @@ Public Class Form1
                     End If
 
 
-                    BT4 = DSP1(Xanyo, 0)
+                    BT4 = DSP1(RowNo, 0)
                     ' A one-character command such as ";" is padded to two characters so the
                     ' listing stays aligned.
                     BT4 = BT4.PadRight(2, " ")
 
-                    Tx_Program.AppendText(BT2 + " : " + BT4 + "【" + BT3 + " " + DSP1(Xanyo, 1) + "】　" + BT1)
+                    Tx_Program.AppendText(BT2 + " : " + BT4 + "【" + BT3 + " " + DSP1(RowNo, 1) + "】　" + BT1)
                     Tx_Program.AppendText(System.Environment.NewLine)
 
                     X2g = X2g + 1
